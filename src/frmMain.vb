@@ -72,9 +72,10 @@ Public Class frmMain
         Dim frame As New List(Of Byte)(New Byte() {&HFF, &HFF, &HFF, &HFF, &HFF, &H2, &H80, command, CByte(data.Length)})
         frame.AddRange(data)
         frame.Add(CheckSum(frame.GetRange(5, frame.Count - 5)))
+        Dim request() As Byte = frame.ToArray()
         For attempt As Integer = 0 To MaxRetries
             If attempt > 0 Then ComRetries += 1
-            stream.Write(frame.ToArray(), 0, frame.Count)
+            stream.Write(request, 0, request.Length)
             ComTx += 1
             If ReadReply(stream, command) Then
                 ComRx += 1
